@@ -902,8 +902,8 @@ Public Class uiMstERekanan
         bntotalPages.Enabled = True
         bnRefresh.Enabled = True
 
-        If bnList.Items("bnPage").Text = 0 Then
-            bnList.Items("bnPage").Text = 1
+        If bnList.Items("bnpage").Text = 0 Then
+            bnList.Items("bnpage").Text = 1
         End If
 
         'IF RECORD IS IN THE LAST PAGE THEN DISABLE MoveLastItem,MoveNextItem,MoveLastItem

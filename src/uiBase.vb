@@ -1,0 +1,170 @@
+Imports System.Net
+
+' The framework's base screen. The host program (the Browser) names the screen it hosts
+' "MainControl" and hands it Browser, Parameter and UserName; without a host they stay empty.
+Public Class uiBase
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents tbrMain As New ToolStrip
+    Friend WithEvents tbtnNew As New ToolStripButton("New")
+    Friend WithEvents tbtnLoad As New ToolStripButton("Load")
+    Friend WithEvents tbtnSave As New ToolStripButton("Save")
+    Friend WithEvents tbtnDel As New ToolStripButton("Delete")
+    Friend WithEvents tbtnPrint As New ToolStripButton("Print")
+    Friend WithEvents tbtnQuery As New ToolStripButton("Query")
+    Friend WithEvents tbtnFirst As New ToolStripButton("First")
+    Friend WithEvents tbtnPrev As New ToolStripButton("Prev")
+    Friend WithEvents tbtnNext As New ToolStripButton("Next")
+    Friend WithEvents tbtnLast As New ToolStripButton("Last")
+    Friend WithEvents ToolStripSeparator4 As New ToolStripSeparator
+    Friend WithEvents tbtnRowAdd As New ToolStripButton("Add Row")
+    Friend WithEvents tbtnRowDel As New ToolStripButton("Delete Row")
+
+    Friend tbl_MstSetting As New DataTable("tbl_MstSetting")
+    Friend tbl_MstSettingProgram As New DataTable("tbl_MstSettingProgram")
+
+    Public Browser As Object
+    Public Parameter As String = ""
+    Public UserName As String = ""
+
+    Public Sub New()
+        Dim ds As New DataSet("setting")
+
+        tbrMain.Items.AddRange(New ToolStripItem() {tbtnNew, tbtnLoad, tbtnSave, tbtnDel, tbtnPrint, New ToolStripSeparator, tbtnQuery, New ToolStripSeparator, tbtnFirst, tbtnPrev, tbtnNext, tbtnLast, ToolStripSeparator4, tbtnRowAdd, tbtnRowDel})
+        Controls.Add(tbrMain)
+        Size = New Size(753, 548)
+
+        tbl_MstSetting.Columns.Add("name")
+        tbl_MstSetting.Columns.Add("value")
+        tbl_MstSettingProgram.Columns.Add("program")
+        tbl_MstSettingProgram.Columns.Add("name")
+        tbl_MstSettingProgram.Columns.Add("value")
+        ds.Tables.Add(tbl_MstSetting)
+        ds.Tables.Add(tbl_MstSettingProgram)
+        ds.ReadXml(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ADM03EREKWS.setting.xml"), XmlReadMode.IgnoreSchema)
+    End Sub
+
+    Public Function GetSetting(ByVal name As String) As String
+        GetSetting = ""
+        For Each row As DataRow In tbl_MstSetting.Rows
+            If CStr(row("name")) = name Then GetSetting = Convert.ToString(row("value"))
+        Next
+    End Function
+
+    Public Sub MergeProgramSetting(ByVal progid As String)
+        For Each row As DataRow In tbl_MstSettingProgram.Rows
+            If CStr(row("program")) = progid Then tbl_MstSetting.Rows.Add(row("name"), row("value"))
+        Next
+    End Sub
+
+    Public ReadOnly Property ServiceUrl() As String
+        Get
+            Return GetSetting("ServiceUrl")
+        End Get
+    End Property
+
+    Public ReadOnly Property proxy() As String
+        Get
+            Return GetSetting("proxy")
+        End Get
+    End Property
+
+    Public ReadOnly Property proxyip() As String
+        Get
+            Return GetSetting("proxyip")
+        End Get
+    End Property
+
+    Public ReadOnly Property proxyport() As String
+        Get
+            Return GetSetting("proxyport")
+        End Get
+    End Property
+
+    Public Function DataFillPage(ByVal tbl As DataTable, ByVal storedprocedure As String, ByVal criteria As String, ByVal page As Integer, ByVal pagesize As Integer, ByVal channel_id As String) As Boolean
+        Dim ws As New adm03erek.wsADM03EREK
+        Dim ds As New DataSet
+
+        ws.Url = ServiceUrl
+        If proxy <> "noproxy" Then ws.Proxy = New WebProxy(proxyip, CInt(proxyport))
+        If Not ws.DataFillPage(ds, storedprocedure, criteria, page, pagesize, channel_id) Then Return False
+        tbl.Merge(ds.Tables(0), False, MissingSchemaAction.Add)
+        Return True
+    End Function
+
+    Private Sub tbtn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tbtnNew.Click, tbtnLoad.Click, tbtnSave.Click, tbtnDel.Click, tbtnPrint.Click, tbtnQuery.Click, tbtnFirst.Click, tbtnPrev.Click, tbtnNext.Click, tbtnLast.Click, tbtnRowAdd.Click, tbtnRowDel.Click
+        Select Case True
+            Case sender Is tbtnNew : btnNew_Click()
+            Case sender Is tbtnLoad : btnLoad_Click()
+            Case sender Is tbtnSave : btnSave_Click()
+            Case sender Is tbtnDel : btnDel_Click()
+            Case sender Is tbtnPrint : btnPrint_Click()
+            Case sender Is tbtnQuery : btnQuery_Click()
+            Case sender Is tbtnFirst : btnFirst_Click()
+            Case sender Is tbtnPrev : btnPrev_Click()
+            Case sender Is tbtnNext : btnNext_Click()
+            Case sender Is tbtnLast : btnLast_Click()
+            Case sender Is tbtnRowAdd : btnRowAdd_Click()
+            Case sender Is tbtnRowDel : btnRowDel_Click()
+        End Select
+    End Sub
+
+    Public Overridable Function btnNew_Click() As Boolean
+        Return True
+    End Function
+
+    Public Overridable Function btnLoad_Click() As Boolean
+        Return True
+    End Function
+
+    Public Overridable Function btnSave_Click() As Boolean
+        Return True
+    End Function
+
+    Public Overridable Function btnDel_Click() As Boolean
+        Return True
+    End Function
+
+    Public Overridable Function btnPrint_Click() As Boolean
+        Return True
+    End Function
+
+    Public Overridable Function btnQuery_Click() As Boolean
+        Return True
+    End Function
+
+    Public Overridable Function btnFirst_Click() As Boolean
+        Return True
+    End Function
+
+    Public Overridable Function btnPrev_Click() As Boolean
+        Return True
+    End Function
+
+    Public Overridable Function btnNext_Click() As Boolean
+        Return True
+    End Function
+
+    Public Overridable Function btnLast_Click() As Boolean
+        Return True
+    End Function
+
+    Public Overridable Function btnRowAdd_Click() As Boolean
+        Return True
+    End Function
+
+    Public Overridable Function btnRowDel_Click() As Boolean
+        Return True
+    End Function
+
+End Class
+
+Public Enum FormSaveResult
+    SaveSuccess
+    SaveError
+    Nochanges
+End Enum
+
+Public Class DBConcurException
+    Inherits Exception
+End Class
