@@ -6,6 +6,8 @@ Module Example
         Dim browser As New Form
         Dim screen As New ADM03EREKWS.uiMstERekanan
 
+        ' The Browser runs on an Indonesian desktop: the screen reads dates as dd/MM/yyyy.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("id-ID")
         browser.Text = "Evaluation Rekanan"
         browser.Size = New Size(780, 620)
         screen.Name = "MainControl"

@@ -81,6 +81,30 @@ Public Class uiBase
         End Get
     End Property
 
+    ' .NET's CurrencyManager.EndCurrentEdit writes the changed bound controls back to the row; Mono's
+    ' does not. The screens reach it through Me.BindingContext(table), so this writes them back first.
+    Public Shadows ReadOnly Property BindingContext(ByVal dataSource As Object) As BindingManagerBase
+        Get
+            Dim manager As BindingManagerBase = MyBase.BindingContext(dataSource)
+            Dim row As DataRowView
+
+            If manager.Position < 0 OrElse Not TypeOf manager.Current Is DataRowView Then Return manager
+            row = CType(manager.Current, DataRowView)
+            For Each item As Binding In manager.Bindings
+                If IsChanged(CStr(CallByName(item.Control, item.PropertyName, CallType.Get)), row(item.BindingMemberInfo.BindingField), row.Row.Table.Columns(item.BindingMemberInfo.BindingField).DataType) Then item.WriteValue()
+            Next
+            Return manager
+        End Get
+    End Property
+
+    Private Shared Function IsChanged(ByVal text As String, ByVal value As Object, ByVal type As Type) As Boolean
+        Try
+            Return Convert.ToString(Convert.ChangeType(text, type)) <> Convert.ToString(value)
+        Catch
+            Return True
+        End Try
+    End Function
+
     Public Function DataFillPage(ByVal tbl As DataTable, ByVal storedprocedure As String, ByVal criteria As String, ByVal page As Integer, ByVal pagesize As Integer, ByVal channel_id As String) As Boolean
         Dim ws As New adm03erek.wsADM03EREK
         Dim ds As New DataSet

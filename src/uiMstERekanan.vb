@@ -117,7 +117,7 @@ Public Class uiMstERekanan
         tbl.Columns("rekanan_id").DefaultValue = ""
         tbl.Columns("rekanan_name").DefaultValue = ""
         tbl.Columns("rekananevaluation_reviewby").DefaultValue = ""
-        tbl.Columns("rekananevaluation_reviewdate").DefaultValue = Now()
+        tbl.Columns("rekananevaluation_reviewdate").DefaultValue = Today()
         tbl.Columns("rekananevaluation_qualitysystem").DefaultValue = 0
         tbl.Columns("rekananevaluation_qualityconcern").DefaultValue = 0
         tbl.Columns("rekananevaluation_companyhistory").DefaultValue = 0
