@@ -44,6 +44,29 @@ Public Class uiBase
         ds.ReadXml(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ADM03EREKWS.setting.xml"), XmlReadMode.IgnoreSchema)
     End Sub
 
+    Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+        ReleasePagingBars(Me)
+        MyBase.OnLoad(e)
+    End Sub
+
+    ' A BindingNavigator with no BindingSource is a paging bar whose buttons the screen handles itself;
+    ' Mono's would still reset its page and count after each click, so it lets go of them.
+    Private Shared Sub ReleasePagingBars(ByVal parent As Control)
+        For Each child As Control In parent.Controls
+            If TypeOf child Is BindingNavigator AndAlso CType(child, BindingNavigator).BindingSource Is Nothing Then
+                With CType(child, BindingNavigator)
+                    .MoveFirstItem = Nothing
+                    .MovePreviousItem = Nothing
+                    .MoveNextItem = Nothing
+                    .MoveLastItem = Nothing
+                    .PositionItem = Nothing
+                    .CountItem = Nothing
+                End With
+            End If
+            ReleasePagingBars(child)
+        Next
+    End Sub
+
     Public Function GetSetting(ByVal name As String) As String
         GetSetting = ""
         For Each row As DataRow In tbl_MstSetting.Rows

@@ -343,6 +343,21 @@ Public Class uiMstERekanan
 
     End Sub
 
+    Private Sub bnRefresh_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bnRefresh.Click
+        'FOR RETRIEVING CURRENT PAGE AGAIN
+        Dim exc As Exception
+
+        bnRefresh.Enabled = False
+
+        Try
+            uiMstERekanan_Retrieve()
+        Catch exc
+        Finally
+            bnRefresh.Enabled = True
+        End Try
+
+    End Sub
+
     Private Function FormatDgvMstRekananevaluation(ByRef objDgv As DataGridView) As Boolean
         objDgv.Columns.Clear()
         With objDgv.Columns
@@ -486,15 +501,15 @@ Public Class uiMstERekanan
 
         condition = search
 
-        If CInt(bnrow.Text) > 0 Then
-            Try
+        Try
+            If CInt(bnrow.Text) > 0 Then
                 records = CInt(bnrow.Text)
-            Catch exc
-                MessageBox.Show("Batasan hanya bisa diisi bilangan bulat. Misalnya 1 s/d 1000" & vbCrLf & exc.Message, mUiName, MessageBoxButtons.OK, MessageBoxIcon.Error)
-            End Try
-        Else
-            records = 0
-        End If
+            Else
+                records = 0
+            End If
+        Catch exc
+            MessageBox.Show("Batasan hanya bisa diisi bilangan bulat. Misalnya 1 s/d 1000" & vbCrLf & exc.Message, mUiName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
 
         tbl_MstRekananevaluation.Clear()
 
@@ -582,6 +597,24 @@ Public Class uiMstERekanan
     End Function
 
     Private Function uiMstERekanan_Print() As Boolean
+        Dim doc As New Printing.PrintDocument
+        Dim dlg As New PrintPreviewDialog
+        Dim fields() As Control = {lbl_Rekananevaluation_id, obj_Rekananevaluation_id, lbl_Rekanan_id, obj_Rekanan_name, lbl_Rekananevaluation_reviewby, obj_Rekananevaluation_reviewby, lbl_Rekananevaluation_reviewdate, obj_Rekananevaluation_reviewdate, Label23, obj_Rekananevaluation_descr, _
+            lbl_Rekananevaluation_qualitysystem, obj_Rekananevaluation_qualitysystem, lbl_Rekananevaluation_companyhistory, obj_Rekananevaluation_companyhistory, lbl_Rekananevaluation_pricequality, obj_Rekananevaluation_pricequality, lbl_Rekananevaluation_pricenegotiation, obj_Rekananevaluation_pricenegotiation, _
+            lbl_Rekananevaluation_timeline, obj_Rekananevaluation_timeline, lbl_Rekananevaluation_capability, obj_Rekananevaluation_sizecompany, lbl_Rekananevaluation_technicalability, obj_Rekananevaluation_technicalability, lbl_Rekananevaluation_rating, obj_Rekananevaluation_rating, lbl_Rekananevaluation_createby, obj_Rekananevaluation_createby, lbl_Rekananevaluation_createdate, obj_Rekananevaluation_createdate}
+        Dim text As String = mUiName & vbCrLf & vbCrLf
+        Dim i As Integer
+
+        For i = 0 To fields.Length - 1 Step 2
+            text = text & fields(i).Text & " : " & fields(i + 1).Text & vbCrLf
+        Next
+        text = text & lblValue.Text
+
+        doc.DocumentName = mUiName & " " & obj_Rekananevaluation_id.Text
+        AddHandler doc.PrintPage, Sub(sender As Object, e As Printing.PrintPageEventArgs) e.Graphics.DrawString(text, Me.Font, Brushes.Black, e.MarginBounds.Left, e.MarginBounds.Top)
+        dlg.Document = doc
+        dlg.ShowDialog(Me)
+        Return True
     End Function
 
     Private Function uiMstERekanan_Delete() As Boolean
