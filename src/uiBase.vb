@@ -33,6 +33,8 @@ Public Class uiBase
         tbrMain.Items.AddRange(New ToolStripItem() {tbtnNew, tbtnLoad, tbtnSave, tbtnDel, tbtnPrint, New ToolStripSeparator, tbtnQuery, New ToolStripSeparator, tbtnFirst, tbtnPrev, tbtnNext, tbtnLast, ToolStripSeparator4, tbtnRowAdd, tbtnRowDel})
         Controls.Add(tbrMain)
         Size = New Size(753, 548)
+        ' Under Mono the stand-in for Microsoft Sans Serif is taller: at 7.5 pt the designers' 13-pixel labels hold their text.
+        Font = New Font("Microsoft Sans Serif", 7.5!)
 
         tbl_MstSetting.Columns.Add("name")
         tbl_MstSetting.Columns.Add("value")
