@@ -1,10 +1,9 @@
-Imports System.Net
-Imports System.Web
-Imports System.Web.Hosting
-
 ' Host of the wsADM03EREK stand-in: an HttpListener on 127.0.0.1 hands each request to
 ' ASP.NET, which serves wsADM03EREK.asmx from this folder (xsp4 does not start here).
 ' mono wsADM03EREK.exe PORT [DATAFILE]
+Imports System.Net
+Imports System.Web
+Imports System.Web.Hosting
 Public Class Host
     Inherits MarshalByRefObject
 

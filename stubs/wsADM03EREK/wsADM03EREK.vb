@@ -1,8 +1,7 @@
-Imports System.Web.Services
-
 ' Stand-in for the wsADM03EREK web service, which can't be had here: it keeps the rekanan and
 ' their evaluations in a DataSet XML file (WSADM03EREK_DATA, set by Host) and answers the
 ' screen's web methods from it, writing the file back on change.
+Imports System.Web.Services
 <WebService([Namespace]:="http://tempuri.org/")>
 Public Class wsADM03EREK
     Inherits WebService
