@@ -1,6 +1,7 @@
 ' The framework's look-up dialog: pages through a stored procedure with DataFillPage, with a
 ' search box, and hands back the chosen row's values ("rows" first, then the fields).
 Imports ADM03EREKWS.clsUtil
+
 Public Class dlgPage
     Inherits System.Windows.Forms.Form
 

@@ -1,6 +1,7 @@
 ' The framework's base screen. The host program (the Browser) names the screen it hosts
 ' "MainControl" and hands it Browser, Parameter and UserName; without a host they stay empty.
 Imports System.Net
+
 Public Class uiBase
     Inherits System.Windows.Forms.UserControl
 

@@ -4,6 +4,7 @@
 Imports System.Net
 Imports System.Web
 Imports System.Web.Hosting
+
 Public Class Host
     Inherits MarshalByRefObject
 

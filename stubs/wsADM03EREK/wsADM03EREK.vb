@@ -2,6 +2,7 @@
 ' their evaluations in a DataSet XML file (WSADM03EREK_DATA, set by Host) and answers the
 ' screen's web methods from it, writing the file back on change.
 Imports System.Web.Services
+
 <WebService([Namespace]:="http://tempuri.org/")>
 Public Class wsADM03EREK
     Inherits WebService
