@@ -122,11 +122,15 @@ Public Class uiBase
         End Get
     End Property
 
+    ' A control holds a change when its text is neither the value as the binding shows it nor that value
+    ' typed again. A text that is no value of the column's type is not written: .NET's parse fails and
+    ' leaves the row as it was.
     Private Shared Function IsChanged(ByVal text As String, ByVal value As Object, ByVal type As Type) As Boolean
+        If text = ComponentModel.TypeDescriptor.GetConverter(value).ConvertToString(value) Then Return False
         Try
             Return Convert.ToString(Convert.ChangeType(text, type)) <> Convert.ToString(value)
         Catch
-            Return True
+            Return False
         End Try
     End Function
 

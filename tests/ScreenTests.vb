@@ -78,13 +78,18 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
-    Public Sub New_opens_a_blank_evaluation_with_its_defaults()
+    Public Sub New_opens_a_blank_evaluation_with_its_defaults_whatever_was_listed()
         Using s As New Screen
+            ' From the list, New first opens the listed EV0001, then clears it for the new one.
+            s.Load()
             s.Ui.tbtnNew.PerformClick()
+            Assert.Empty(s.Messages)
             Assert.Equal(1, s.Ui.ftabMain.SelectedIndex)
             Assert.Equal("", s.Ui.obj_Rekananevaluation_id.Text)
+            Assert.Equal("", s.Ui.obj_Rekananevaluation_reviewby.Text)
             Assert.Equal(Today, s.Ui.obj_Rekananevaluation_reviewdate.Value.Date)
             Assert.All(Combos(s), Sub(combo) Assert.Equal("0", combo.Text))
+            Assert.Equal("0", s.Ui.obj_Rekananevaluation_rating.Text)
             Assert.True(s.Ui.tbtnSave.Enabled)
         End Using
     End Sub
@@ -109,21 +114,26 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
-    Public Sub Save_stores_a_new_evaluation_and_shows_its_id_and_creator()
+    Public Sub Save_stores_a_new_evaluation_made_after_an_open_one_and_shows_its_id_and_creator()
         Using s As New Screen
+            s.Load()
+            s.Open(1)
             s.Ui.tbtnNew.PerformClick()
+            s.Ui.obj_Rekananevaluation_reviewby.Text = "ceo"
             s.Ui.obj_Rekanan_id.Text = "RK002"
             s.Ui.obj_Rekananevaluation_descr.Text = "First order"
-            ChoosePoints(s, 4)
             s.Ui.tbtnSave.PerformClick()
-            Assert.Equal("Data Saved", s.Messages.Last())
             Assert.Equal("EV0004", s.Ui.obj_Rekananevaluation_id.Text)
             Assert.Equal("tester", s.Ui.obj_Rekananevaluation_createby.Text)
             Assert.Equal("CV Mitra Teknik", s.Ui.obj_Rekanan_name.Text)
             Dim row As DataRow = s.Stored().Select("rekananevaluation_id = 'EV0004'").Single()
+            Assert.Equal("ceo", row("rekananevaluation_reviewby"))
             Assert.Equal("First order", row("rekananevaluation_descr"))
-            Assert.Equal("4", row("rekananevaluation_qualitysystem"))
-            Assert.Equal("0.50", row("rekananevaluation_rating"))
+            Assert.All(Combos(s), Sub(combo) Assert.Equal("0", combo.Text))
+            Assert.All({"qualitysystem", "companyhistory", "pricequality", "pricenegotiation", "technicalability", "capability", "technicalassistance", "rating"}, Sub(point) Assert.Equal("0", row("rekananevaluation_" & point)))
+            ' Shown as saved, to the second of its create date: nothing left to save.
+            s.Ui.tbtnSave.PerformClick()
+            Assert.Equal({"Data Saved", "All changes has been saved"}, s.Messages.ToArray())
         End Using
     End Sub
 

@@ -31,6 +31,10 @@ Public Class wsADM03EREK
         evaluation.Columns.Add("rekananevaluation_createby")
         evaluation.Columns.Add("rekananevaluation_createdate", GetType(DateTime))
         evaluation.Columns.Add("rowid")
+        ' The screen's defaults for a new evaluation; its table schema hands them on.
+        For Each column As DataColumn In evaluation.Columns
+            column.DefaultValue = If(column.DataType Is GetType(String), "", If(column.DataType Is GetType(DateTime), CObj(Today), 0))
+        Next
         ds.ReadXml(Environment.GetEnvironmentVariable("WSADM03EREK_DATA"), XmlReadMode.IgnoreSchema)
         Return ds
     End Function
