@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ' Opens uiMstERekanan the way the example host does, against the wsADM03EREK stand-in started
-' on a fresh copy of its data, and answers the message boxes and dialogs that the screen opens.
+' on a fresh copy of its project's data, and answers the message boxes and dialogs that the screen opens.
 Public Class Screen
     Implements IDisposable
 
@@ -19,7 +19,7 @@ Public Class Screen
         Dim start As New ProcessStartInfo("mono", "wsADM03EREK.exe " & New Uri(Ui.ServiceUrl).Port & " " & DataFile)
 
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("id-ID")
-        IO.File.Copy(IO.Path.Combine(folder, "data.xml"), DataFile, True)
+        IO.File.Copy(IO.Path.Combine(folder, "../../../data.xml"), DataFile, True)
         start.WorkingDirectory = folder
         start.UseShellExecute = False
         start.RedirectStandardOutput = True
