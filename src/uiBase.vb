@@ -48,6 +48,7 @@ Public Class uiBase
 
     Protected Overrides Sub OnLoad(ByVal e As EventArgs)
         ReleasePagingBars(Me)
+        WatchBoundControls(Me)
         MyBase.OnLoad(e)
     End Sub
 
@@ -111,26 +112,47 @@ Public Class uiBase
     Public Shadows ReadOnly Property BindingContext(ByVal dataSource As Object) As BindingManagerBase
         Get
             Dim manager As BindingManagerBase = MyBase.BindingContext(dataSource)
-            Dim row As DataRowView
 
-            If manager.Position < 0 OrElse Not TypeOf manager.Current Is DataRowView Then Return manager
-            row = CType(manager.Current, DataRowView)
             For Each item As Binding In manager.Bindings
-                If IsChanged(CStr(CallByName(item.Control, item.PropertyName, CallType.Get)), row(item.BindingMemberInfo.BindingField), row.Row.Table.Columns(item.BindingMemberInfo.BindingField).DataType) Then item.WriteValue()
+                If IsChanged(item) Then item.WriteValue()
             Next
             Return manager
         End Get
     End Property
 
-    ' A control holds a change when its text is neither the value as the binding shows it nor that value
-    ' typed again. A text that is no value of the column's type is not written: .NET's parse fails and
-    ' leaves the row as it was.
-    Private Shared Function IsChanged(ByVal text As String, ByVal value As Object, ByVal type As Type) As Boolean
+    ' .NET's Binding writes a control back when it loses focus only if it was changed; Mono's writes
+    ' each one, and a row that was only looked at ends Modified. This runs before Mono's, and lets it
+    ' write the changed ones alone, and those whose text it can't parse, which keep the focus as on .NET.
+    Private Shared Sub WatchBoundControls(ByVal parent As Control)
+        For Each child As Control In parent.Controls
+            AddHandler child.Validating, AddressOf BoundControl_Validating
+            WatchBoundControls(child)
+        Next
+    End Sub
+
+    Private Shared Sub BoundControl_Validating(ByVal sender As Object, ByVal e As ComponentModel.CancelEventArgs)
+        For Each item As Binding In CType(sender, Control).DataBindings
+            item.DataSourceUpdateMode = If(IsChanged(item).GetValueOrDefault(True), DataSourceUpdateMode.OnValidation, DataSourceUpdateMode.Never)
+        Next
+    End Sub
+
+    ' A bound control holds a change when its text is neither the row's value as the binding shows it nor
+    ' that value typed again. A text that is no value of the column's type is neither (Nothing): .NET's
+    ' parse fails and leaves the row as it was.
+    Private Shared Function IsChanged(ByVal item As Binding) As Boolean?
+        Dim manager As BindingManagerBase = item.BindingManagerBase
+        Dim text As String = CStr(CallByName(item.Control, item.PropertyName, CallType.Get))
+        Dim row As DataRowView
+        Dim value As Object
+
+        If manager Is Nothing OrElse manager.Position < 0 OrElse Not TypeOf manager.Current Is DataRowView Then Return False
+        row = CType(manager.Current, DataRowView)
+        value = row(item.BindingMemberInfo.BindingField)
         If text = ComponentModel.TypeDescriptor.GetConverter(value).ConvertToString(value) Then Return False
         Try
-            Return Convert.ToString(Convert.ChangeType(text, type)) <> Convert.ToString(value)
+            Return Convert.ToString(Convert.ChangeType(text, row.Row.Table.Columns(item.BindingMemberInfo.BindingField).DataType)) <> Convert.ToString(value)
         Catch
-            Return False
+            Return Nothing
         End Try
     End Function
 

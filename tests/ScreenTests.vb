@@ -12,6 +12,14 @@ Public Class ScreenTests
         Next
     End Sub
 
+    ' Moves the focus from control to control, as clicks do, so that each one left validates.
+    Private Shared Sub Visit(ByVal ParamArray controls() As Control)
+        For Each control As Control In controls
+            control.Focus()
+            Application.DoEvents()
+        Next
+    End Sub
+
     <Fact>
     Public Sub Opens_on_the_list_with_toolbar_paging_bar_and_point_combos()
         Using s As New Screen
@@ -145,6 +153,7 @@ Public Class ScreenTests
             s.Ui.obj_Rekananevaluation_descr.Text = "Deliveries on time"
             s.Ui.tbtnSave.PerformClick()
             Assert.Equal("Deliveries on time", s.Stored().Select("rekananevaluation_id = 'EV0002'").Single()("rekananevaluation_descr"))
+            Visit(s.Ui.obj_Rekananevaluation_reviewby, s.Ui.obj_Rekananevaluation_descr, s.Ui.obj_Rekananevaluation_reviewdate, s.Ui.obj_Rekananevaluation_timeline, s.Ui.obj_Rekananevaluation_rating, s.Ui.obj_Rekanan_id)
             s.Ui.tbtnSave.PerformClick()
             Assert.Equal("All changes has been saved", s.Messages.Last())
         End Using
@@ -171,6 +180,7 @@ Public Class ScreenTests
         Using s As New Screen
             s.Load()
             s.Open(0)
+            Visit(s.Ui.obj_Rekananevaluation_reviewby, s.Ui.obj_Rekananevaluation_descr, s.Ui.obj_Rekananevaluation_reviewdate, s.Ui.obj_Rekananevaluation_qualitysystem, s.Ui.obj_Rekanan_id)
             s.Ui.tbtnNext.PerformClick()
             Assert.Equal("EV0002", s.Ui.obj_Rekananevaluation_id.Text)
             s.Ui.tbtnLast.PerformClick()
@@ -179,6 +189,7 @@ Public Class ScreenTests
             Assert.Equal("EV0002", s.Ui.obj_Rekananevaluation_id.Text)
             s.Ui.tbtnFirst.PerformClick()
             Assert.Equal("EV0001", s.Ui.obj_Rekananevaluation_id.Text)
+            Assert.Empty(s.Messages)
         End Using
     End Sub
 
