@@ -130,20 +130,9 @@ Namespace adm03erek
     Public Class HelloWorldCompletedEventArgs
         Inherits System.ComponentModel.AsyncCompletedEventArgs
         
-        Private results() As Object
-        
-        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        Friend Sub New(ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
             MyBase.New(exception, cancelled, userState)
-            Me.results = results
         End Sub
-        
-        '''<remarks/>
-        Public ReadOnly Property Result() As String
-            Get
-                Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),String)
-            End Get
-        End Property
     End Class
     
     '''<remarks/>
@@ -153,36 +142,9 @@ Namespace adm03erek
     Public Class uiMstERekanan_SaveCompletedEventArgs
         Inherits System.ComponentModel.AsyncCompletedEventArgs
         
-        Private results() As Object
-        
-        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        Friend Sub New(ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
             MyBase.New(exception, cancelled, userState)
-            Me.results = results
         End Sub
-        
-        '''<remarks/>
-        Public ReadOnly Property Result() As Boolean
-            Get
-                Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),Boolean)
-            End Get
-        End Property
-        
-        '''<remarks/>
-        Public ReadOnly Property id() As String
-            Get
-                Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(1),String)
-            End Get
-        End Property
-        
-        '''<remarks/>
-        Public ReadOnly Property dataset() As System.Data.DataSet
-            Get
-                Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(2),System.Data.DataSet)
-            End Get
-        End Property
     End Class
     
     '''<remarks/>
@@ -192,20 +154,9 @@ Namespace adm03erek
     Public Class uiMstERekanan_DeleteRowCompletedEventArgs
         Inherits System.ComponentModel.AsyncCompletedEventArgs
         
-        Private results() As Object
-        
-        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        Friend Sub New(ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
             MyBase.New(exception, cancelled, userState)
-            Me.results = results
         End Sub
-        
-        '''<remarks/>
-        Public ReadOnly Property Result() As Boolean
-            Get
-                Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),Boolean)
-            End Get
-        End Property
     End Class
     
     '''<remarks/>
@@ -215,28 +166,9 @@ Namespace adm03erek
     Public Class DataFillCompletedEventArgs
         Inherits System.ComponentModel.AsyncCompletedEventArgs
         
-        Private results() As Object
-        
-        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        Friend Sub New(ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
             MyBase.New(exception, cancelled, userState)
-            Me.results = results
         End Sub
-        
-        '''<remarks/>
-        Public ReadOnly Property Result() As Boolean
-            Get
-                Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),Boolean)
-            End Get
-        End Property
-        
-        '''<remarks/>
-        Public ReadOnly Property dataset() As System.Data.DataSet
-            Get
-                Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(1),System.Data.DataSet)
-            End Get
-        End Property
     End Class
     
     '''<remarks/>
@@ -246,28 +178,9 @@ Namespace adm03erek
     Public Class DataFillLimitCompletedEventArgs
         Inherits System.ComponentModel.AsyncCompletedEventArgs
         
-        Private results() As Object
-        
-        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        Friend Sub New(ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
             MyBase.New(exception, cancelled, userState)
-            Me.results = results
         End Sub
-        
-        '''<remarks/>
-        Public ReadOnly Property Result() As Boolean
-            Get
-                Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),Boolean)
-            End Get
-        End Property
-        
-        '''<remarks/>
-        Public ReadOnly Property dataset() As System.Data.DataSet
-            Get
-                Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(1),System.Data.DataSet)
-            End Get
-        End Property
     End Class
     
     '''<remarks/>
@@ -277,28 +190,9 @@ Namespace adm03erek
     Public Class DataFillPageCompletedEventArgs
         Inherits System.ComponentModel.AsyncCompletedEventArgs
         
-        Private results() As Object
-        
-        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        Friend Sub New(ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
             MyBase.New(exception, cancelled, userState)
-            Me.results = results
         End Sub
-        
-        '''<remarks/>
-        Public ReadOnly Property Result() As Boolean
-            Get
-                Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),Boolean)
-            End Get
-        End Property
-        
-        '''<remarks/>
-        Public ReadOnly Property dataset() As System.Data.DataSet
-            Get
-                Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(1),System.Data.DataSet)
-            End Get
-        End Property
     End Class
     
 End Namespace
