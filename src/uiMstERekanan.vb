@@ -1165,18 +1165,18 @@ Public Class uiMstERekanan
         capability = CInt(obj_Rekananevaluation_companyhistory.SelectedValue)
         pricenegotiation = CInt(obj_Rekananevaluation_pricenegotiation.SelectedValue)
         pricequality = CInt(obj_Rekananevaluation_pricequality.SelectedValue)
-        Dim technicalassistance As Integer
+        Dim qualityconcern As Integer
         timeline = CInt(obj_Rekananevaluation_timeline.SelectedValue)
         technicalability = CInt(obj_Rekananevaluation_technicalability.SelectedValue)
         Dim sizecompany As Integer
         sizecompany = CInt(obj_Rekananevaluation_sizecompany.SelectedValue)
-        technicalassistance = CInt(obj_Rekananevaluation_timeline.SelectedValue)
         Try
             If Not cmbc.SelectedValue Is Nothing Then
                 val = cmbc.SelectedValue.ToString()
 
                 If val <> "System.Data.DataRowView" Then
-                    obj_Rekananevaluation_rating.Text = String.Format("{0:#,##0.00}", (sizecompany + qualitysystem + capability + pricenegotiation + pricequality + timeline + technicalability + technicalassistance) / 8)
+                    qualityconcern = CInt(tbl_MstRekananevaluation_Temp.Rows(0)("rekananevaluation_qualityconcern"))
+                    obj_Rekananevaluation_rating.Text = String.Format("{0:#,##0.00}", (sizecompany + qualitysystem + capability + pricenegotiation + pricequality + timeline + technicalability + qualityconcern) / 8)
                 End If
             End If
         Catch exc As Exception

@@ -38,13 +38,14 @@ Public Class ScreenTests
     <Fact>
     Public Sub Chosen_points_show_their_average_and_verdict()
         Using s As New Screen
-            s.Ui.tbtnNew.PerformClick()
+            s.Load()
+            s.Open(0)
+            ' The seven points chosen and EV0001's quality concern, 3, are the eight parts of the average: 38 / 8.
             ChoosePoints(s, 5, 5, 5, 5, 5, 5, 5)
-            Assert.Equal("5,00", s.Ui.obj_Rekananevaluation_rating.Text)
+            Assert.Equal("4,75", s.Ui.obj_Rekananevaluation_rating.Text)
             Assert.Equal("Very Good", s.Ui.lblValue.Text)
-            ' Time Line counts twice in the eight parts of the average: 25 / 8.
             ChoosePoints(s, 4, 3, 4, 3, 2, 3, 4)
-            Assert.Equal("3,13", s.Ui.obj_Rekananevaluation_rating.Text)
+            Assert.Equal("3,25", s.Ui.obj_Rekananevaluation_rating.Text)
             Assert.Equal("Average", s.Ui.lblValue.Text)
         End Using
     End Sub
