@@ -286,6 +286,7 @@ Public Class uiMstERekanan
             bnpage.Text = CStr(CInt(Me.bnpage.Text) - 1)
             uiMstERekanan_Retrieve()
         Catch exc
+            MsgBox(exc.Message)
         Finally
             bnMovePreviousItem.Enabled = True
         End Try
@@ -321,6 +322,7 @@ Public Class uiMstERekanan
             bnpage.Text = CStr(CInt(Me.bnpage.Text) + 1)
             uiMstERekanan_Retrieve()
         Catch exc
+            MsgBox(exc.Message)
         Finally
             bnMoveNextItem.Enabled = True
         End Try
