@@ -239,7 +239,3 @@ Public Enum FormSaveResult
     SaveError
     Nochanges
 End Enum
-
-Public Class DBConcurException
-    Inherits Exception
-End Class

@@ -156,8 +156,6 @@ Public Class uiMstERekanan
     End Function
 
     Public Overrides Function btnNew_Click() As Boolean
-        Dim result As DialogResult
-        Dim msg As String
         Dim Message As String
 
         Me.Cursor = Cursors.WaitCursor
@@ -178,8 +176,6 @@ Public Class uiMstERekanan
     End Function
 
     Public Overrides Function btnLoad_Click() As Boolean
-        Dim msg As String
-        Dim result As DialogResult
 
         Me.Cursor = Cursors.WaitCursor
         uiMstERekanan_Retrieve()
@@ -211,7 +207,6 @@ Public Class uiMstERekanan
 
     Public Overrides Function btnDel_Click() As Boolean
 
-        Dim msg As String
         Me.Cursor = Cursors.WaitCursor
         uiMstERekanan_Delete()
 
@@ -300,7 +295,7 @@ Public Class uiMstERekanan
         bnMoveFirstItem.Enabled = False
 
         Try
-            bnpage.Text = CStr(1)
+            bnpage.Text = "1"
             uiMstERekanan_Retrieve()
         Catch exc
         Finally
@@ -488,17 +483,13 @@ Public Class uiMstERekanan
     End Function
 
     Private Function uiMstERekanan_Retrieve() As Boolean
-        Dim tbl As DataTable
-        Dim tbl_ As DataTable
         Dim condition As String = ""
         Dim records As Integer
         Dim rows As Integer
 
         Dim search As String = ""
-        Dim channel_id As String
         Dim exc As Exception
 
-        channel_id = ""
         records = 0
 
         condition = search
@@ -539,14 +530,7 @@ Public Class uiMstERekanan
         Dim ds As New DataSet
         Dim tbl As DataTable
         Dim result As FormSaveResult
-        Dim msg As String
         Dim Id As Object = New Object
-        Dim max As Integer = 0
-        Dim state As DataRowState
-
-        Dim dsResult As DataSet
-        Dim isInsert As Boolean
-        Dim objErr As DBConcurException()
         Dim isSuccess As Boolean
 
         Me.Cursor = Cursors.WaitCursor
@@ -559,11 +543,7 @@ Public Class uiMstERekanan
 
         If Not tbl Is Nothing Then
             Try
-                state = CType(tbl_MstRekananevaluation_Temp.Rows(0).RowState, DataRowState)
-
-
                 Id = tbl_MstRekananevaluation_Temp.Rows(0)("rekananevaluation_id")
-
 
                 If Not tbl Is Nothing Then
                     ds.Tables.Add(tbl)
@@ -838,13 +818,9 @@ Public Class uiMstERekanan
     Private Function uiMstERekanan_ConfirmSaveBeforeMove(ByVal Message As String) As Boolean
         Dim tbl As DataTable
         Dim result As FormSaveResult
-        Dim msg As String
         Dim Id As Object = New Object
-        Dim max As Integer = 0
-        Dim state As DataRowState
         Dim dsResult As DataSet
         Dim isInsert, ia As Boolean
-        Dim objErr As DBConcurException()
         Dim res As DialogResult
 
         ia = True
@@ -874,7 +850,6 @@ Public Class uiMstERekanan
                     Case Windows.Forms.DialogResult.Yes
                         RaiseEvent FormBeforeSave(Id)
                         Try
-                            state = CType(tbl_MstRekananevaluation_Temp.Rows(0).RowState, DataRowState)
                             Id = tbl_MstRekananevaluation_Temp.Rows(0)("rekananevaluation_id")
                             If Not tbl Is Nothing Then
                                 dsResult.Tables.Add(tbl)
@@ -964,7 +939,6 @@ Public Class uiMstERekanan
 
     Private Function dlgPage_Open(ByRef id As String, ByRef name As String, ByVal storeprocedure As String, ByVal criteria As String, ByVal formatstring As String, ByVal channel_id As String) As Boolean
         Dim dlg As New dlgPage
-        Dim res As Collection
         Dim obj As Object
         Dim arr As New Collection
 
@@ -997,7 +971,6 @@ Public Class uiMstERekanan
     Private Sub uiMstERekanan_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim myCollection As New Collection
-        Dim NewRowId As String
 
         If Not (Browser Is Nothing) Then
             myCollection = GetParameterCollection(Parameter)
