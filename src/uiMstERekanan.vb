@@ -820,25 +820,25 @@ Public Class uiMstERekanan
         Dim result As FormSaveResult
         Dim Id As Object = New Object
         Dim dsResult As DataSet
-        Dim isInsert, ia As Boolean
+        Dim okay, isSuccess As Boolean
         Dim res As DialogResult
 
-        ia = True
+        isSuccess = True
         dsResult = New DataSet
 
-        isInsert = False
+        okay = False
 
         Me.BindingContext(tbl_MstRekananevaluation_Temp).EndCurrentEdit()
 
         If GetDataTableSize(tbl_MstRekananevaluation_Temp) = tbl_MstRekananevaluation_Temp_Size Then
-            isInsert = False
+            okay = False
             Return True
         End If
 
-        isInsert = True
+        okay = True
 
 
-        If Not Me.DgvMstRekananevaluation.CurrentCell Is Nothing Or isInsert Then
+        If Not Me.DgvMstRekananevaluation.CurrentCell Is Nothing Or okay Then
 
             Me.BindingContext(tbl_MstRekananevaluation_Temp).EndCurrentEdit()
 
@@ -856,9 +856,9 @@ Public Class uiMstERekanan
                                 dsResult.Tables(dsResult.Tables.Count - 1).TableName = "tbl_MstRekananevaluation_Temp"
                             End If
 
-                            ia = wsDataset.uiMstERekanan_Save(Id, dsResult, Me.UserName)
+                            isSuccess = wsDataset.uiMstERekanan_Save(Id, dsResult, Me.UserName)
 
-                            If Not ia Then Throw New Exception("Cannot Save Data")
+                            If Not isSuccess Then Throw New Exception("Cannot Save Data")
                             If Not tbl Is Nothing Then
                                 tbl_MstRekananevaluation_Temp.Clear()
                                 tbl_MstRekananevaluation_Temp.Merge(dsResult.Tables("tbl_MstRekananevaluation_Temp"))
@@ -868,26 +868,26 @@ Public Class uiMstERekanan
                             If SHOW_SAVE_CONFIRMATION Then
                                 MessageBox.Show("Data Saved", mUiName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                             End If
-                            isInsert = True
+                            okay = True
 
                         Catch exc As Exception
                             result = FormSaveResult.SaveError
                             MessageBox.Show("Data Cannot Be Saved" & vbCrLf & exc.Message, mUiName, MessageBoxButtons.OK, MessageBoxIcon.Error)
-                            isInsert = False
+                            okay = False
                         Finally
                         End Try
                         RaiseEvent FormAfterSave(Id, result)
                     Case Windows.Forms.DialogResult.No
-                        isInsert = True
+                        okay = True
                     Case Windows.Forms.DialogResult.Cancel
-                        isInsert = False
+                        okay = False
                 End Select
 
             Else
-                isInsert = True
+                okay = True
             End If
         End If
-        Return isInsert
+        Return okay
     End Function
 
     Private Function uiMstERekanan_FormError() As Boolean
