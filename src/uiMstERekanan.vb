@@ -1128,7 +1128,7 @@ Public Class uiMstERekanan
         Dim qualitysystem As Integer
         Dim pricequality As Integer
         Dim pricenegotiation As Integer
-        Dim capability As Integer
+        Dim companyhistory As Integer
         Dim technicalability As Integer
         Dim timeline As Integer
 
@@ -1137,7 +1137,7 @@ Public Class uiMstERekanan
         cmbc = CType(sender, ComboBox)
 
         qualitysystem = CInt(obj_Rekananevaluation_qualitysystem.SelectedValue)
-        capability = CInt(obj_Rekananevaluation_companyhistory.SelectedValue)
+        companyhistory = CInt(obj_Rekananevaluation_companyhistory.SelectedValue)
         pricenegotiation = CInt(obj_Rekananevaluation_pricenegotiation.SelectedValue)
         pricequality = CInt(obj_Rekananevaluation_pricequality.SelectedValue)
         Dim qualityconcern As Integer
@@ -1151,7 +1151,7 @@ Public Class uiMstERekanan
 
                 If val <> "System.Data.DataRowView" Then
                     qualityconcern = CInt(tbl_MstRekananevaluation_Temp.Rows(0)("rekananevaluation_qualityconcern"))
-                    obj_Rekananevaluation_rating.Text = String.Format("{0:#,##0.00}", (sizecompany + qualitysystem + capability + pricenegotiation + pricequality + timeline + technicalability + qualityconcern) / 8)
+                    obj_Rekananevaluation_rating.Text = String.Format("{0:#,##0.00}", (sizecompany + qualitysystem + companyhistory + pricenegotiation + pricequality + timeline + technicalability + qualityconcern) / 8)
                 End If
             End If
         Catch exc As Exception
